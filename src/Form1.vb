@@ -82,8 +82,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' With the velocity integral gain in use, the slider is capped at 35 (stiffness 3.5). Lowering
-    ''' Maximum below the current Value makes the TrackBar pull Value down to 35. Unchecking
+    ''' With the velocity integral gain in use, the slider is capped at 35 (stiffness 3.5), and a
+    ''' higher Value is pulled down to 35. Unchecking
     ''' restores the 5 - 60 range and resets the value to 45 (4.5). Slider width and label positions
     ''' follow the range.
     ''' </summary>
@@ -111,6 +111,7 @@ Public Class Form1
         ElseIf chboxVeloInteg.Checked = True Then
             tbarStiffness.Minimum = 5
             tbarStiffness.Maximum = 35
+            tbarStiffness.Value = Math.Min(tbarStiffness.Value, 35)
             If TextSize = 125 Then
                 tbarStiffness.Width = 238
                 lblPlus.Left = 456
