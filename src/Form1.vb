@@ -128,6 +128,11 @@ Public Class Form1
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
 
+        ' stop the last calculation's flashing and warnings; the range checks below set them again
+        tmrError.Enabled = False
+        tboxErrorMessageVel.Text = ""
+        tboxErrorMessagePos.Text = ""
+
         ' check inertia ratio
         If tboxInertiaRatio.Text = Nothing Then
             MessageBox.Show("Please enter Inertia Ratio Value!", "Atention", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -250,7 +255,7 @@ Public Class Form1
         Else                                                            ' Both Kp_Vel and Ki_Vel within range
 
             Error_Timer_Vel = 0
-            ' Only the velocity block turns the timer off. It must run before the position block,
+            ' The velocity block turns the timer off here too. It must run before the position block,
             ' which re-enables the timer when a position gain is out of range.
             tmrError.Enabled = False
             tboxVelProp.Text = CStr(Kp_Velocity)

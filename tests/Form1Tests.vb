@@ -132,6 +132,11 @@ Public Class Form1Tests
             Assert.Equal(Color.Red, f.tboxPosInt.ForeColor)
             Assert.StartsWith("Position Integral Gain exceeded", f.tboxErrorMessagePos.Text)
             Assert.Contains("", Flashes(f.tboxPosInt))
+            f.tboxInertiaRatio.Text = "abc"
+            Calculate(f)
+            Assert.Equal({""}, Flashes(f.tboxPosInt))
+            Assert.Equal("", f.tboxErrorMessagePos.Text)
+            f.tboxInertiaRatio.Text = "0"
             Slide(f, 45)
             Calculate(f)
             Assert.False(f.tmrError.Enabled)
