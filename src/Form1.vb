@@ -71,7 +71,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles tbarStiffness.Scroll
+    Private Sub tbarStiffness_Scroll(sender As Object, e As EventArgs) Handles tbarStiffness.Scroll
         tboxSliderValue.Text = (tbarStiffness.Value / 10).ToString
     End Sub
 
