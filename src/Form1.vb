@@ -111,7 +111,7 @@ Public Class Form1
         ElseIf chboxVeloInteg.Checked = True Then
             tbarStiffness.Minimum = 5
             tbarStiffness.Maximum = 35
-            tbarStiffness.Value = Math.Min(tbarStiffness.Value, 35)
+            tbarStiffness.Value = Math.Min(tbarStiffness.Value, tbarStiffness.Maximum)
             If TextSize = 125 Then
                 tbarStiffness.Width = 238
                 lblPlus.Left = 456
