@@ -39,7 +39,7 @@ Public Class Form1
             lblPlus.Left = 625
 
             btnCalculate.Height = 45
-            btnCalculate.Font = New Font("Sans Serif MS", 8, FontStyle.Bold)
+            btnCalculate.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
 
             tboxVelProp.Left = 305
             tboxVelInter.Left = 305
