@@ -36,7 +36,7 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Public Sub J1_StartShowsInitialValuesPicturesAndIcon()
+    Public Sub StartShowsInitialValuesPicturesAndIcon()
         Using f = Open()
             Assert.Equal("0.0", f.tboxInertiaRatio.Text)
             Assert.Equal("2", f.cboxLPFilter.Text)
@@ -51,7 +51,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J2_SliderValueShownAndTypedTextReplaced()
+    Public Sub SliderValueShownAndTypedTextReplaced()
         Using f = Open()
             Slide(f, 23)
             Assert.Equal("2.3", f.tboxSliderValue.Text)
@@ -61,7 +61,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J3_VelocityIntegralCapsStiffnessAndUncheckRestores()
+    Public Sub VelocityIntegralCapsStiffnessAndUncheckRestores()
         Using f = Open()
             f.chboxVeloInteg.Checked = True
             Assert.Equal(35, f.tbarStiffness.Maximum)
@@ -74,7 +74,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J4_CalculatesGainsForEachOption()
+    Public Sub CalculatesGainsForEachOption()
         Using f = Open()
             Assert.Equal(0, Calculate(f))
             Assert.Equal("1854 0 2185 486 0", Gains(f))
@@ -88,7 +88,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J5_BadRatioShowsMessageAndClearsGains()
+    Public Sub BadRatioShowsMessageAndClearsGains()
         Using f = Open()
             For Each ratio In {"", "abc", "20.5", "-1"}
                 f.tboxInertiaRatio.Text = "0.0"
@@ -117,7 +117,7 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Public Sub J6_OutOfRangeGainTurnsRedAndFlashesUntilInRange()
+    Public Sub OutOfRangeGainTurnsRedAndFlashesUntilInRange()
         Using f = Open()
             f.tboxInertiaRatio.Text = "20"
             f.cboxLPFilter.Text = "0"
